@@ -1,0 +1,536 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmhrkaidat
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmhrkaidat))
+        Me.txt_int_aidat_id = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txt_mny_tutar = New System.Windows.Forms.TextBox()
+        Me.btncarikartac = New System.Windows.Forms.Button()
+        Me.txt_nva_ad = New System.Windows.Forms.TextBox()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.txt_nva_makbuzno = New System.Windows.Forms.TextBox()
+        Me.msk_dat_makbuztarihi = New System.Windows.Forms.MaskedTextBox()
+        Me.btnmakbuztarihsec = New System.Windows.Forms.Button()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.dgv_tbl_kasaislem = New System.Windows.Forms.DataGridView()
+        Me.aidat_id = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.daire_id = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.makbuztarihi = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.makbuzno = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.daireno = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.tutar = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.aciklama = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.yil_id = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ay_id = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.pnl_tbl_kasahareket = New System.Windows.Forms.Panel()
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.txt_int_daire_id = New System.Windows.Forms.TextBox()
+        Me.ddl_int_ay_id = New System.Windows.Forms.ComboBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.ddl_int_yil_id = New System.Windows.Forms.ComboBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.btnmakbuznoolustur = New System.Windows.Forms.Button()
+        Me.txt_nva_daireno = New System.Windows.Forms.TextBox()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.txt_nva_soyad = New System.Windows.Forms.TextBox()
+        Me.grbislem = New System.Windows.Forms.GroupBox()
+        Me.lbluyari = New System.Windows.Forms.Label()
+        Me.txt_nva_aciklama = New System.Windows.Forms.TextBox()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.btnkasaliste = New System.Windows.Forms.Button()
+        Me.btnyeni = New System.Windows.Forms.Button()
+        Me.btnkaydet = New System.Windows.Forms.Button()
+        CType(Me.dgv_tbl_kasaislem, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnl_tbl_kasahareket.SuspendLayout()
+        Me.grbislem.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'txt_int_aidat_id
+        '
+        Me.txt_int_aidat_id.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.txt_int_aidat_id.Location = New System.Drawing.Point(516, 138)
+        Me.txt_int_aidat_id.Name = "txt_int_aidat_id"
+        Me.txt_int_aidat_id.ReadOnly = True
+        Me.txt_int_aidat_id.Size = New System.Drawing.Size(100, 20)
+        Me.txt_int_aidat_id.TabIndex = 132
+        Me.txt_int_aidat_id.Visible = False
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(282, 59)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(42, 13)
+        Me.Label1.TabIndex = 136
+        Me.Label1.Text = "Soyadı:"
+        '
+        'txt_mny_tutar
+        '
+        Me.txt_mny_tutar.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.txt_mny_tutar.Location = New System.Drawing.Point(328, 83)
+        Me.txt_mny_tutar.Name = "txt_mny_tutar"
+        Me.txt_mny_tutar.Size = New System.Drawing.Size(100, 20)
+        Me.txt_mny_tutar.TabIndex = 131
+        '
+        'btncarikartac
+        '
+        Me.btncarikartac.Image = CType(resources.GetObject("btncarikartac.Image"), System.Drawing.Image)
+        Me.btncarikartac.Location = New System.Drawing.Point(429, 7)
+        Me.btncarikartac.Name = "btncarikartac"
+        Me.btncarikartac.Size = New System.Drawing.Size(30, 25)
+        Me.btncarikartac.TabIndex = 135
+        Me.btncarikartac.UseVisualStyleBackColor = True
+        '
+        'txt_nva_ad
+        '
+        Me.txt_nva_ad.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.txt_nva_ad.Location = New System.Drawing.Point(327, 32)
+        Me.txt_nva_ad.Name = "txt_nva_ad"
+        Me.txt_nva_ad.Size = New System.Drawing.Size(100, 20)
+        Me.txt_nva_ad.TabIndex = 134
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Location = New System.Drawing.Point(299, 36)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(25, 13)
+        Me.Label11.TabIndex = 133
+        Me.Label11.Text = "Adı:"
+        '
+        'txt_nva_makbuzno
+        '
+        Me.txt_nva_makbuzno.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.txt_nva_makbuzno.Location = New System.Drawing.Point(105, 33)
+        Me.txt_nva_makbuzno.Name = "txt_nva_makbuzno"
+        Me.txt_nva_makbuzno.Size = New System.Drawing.Size(68, 20)
+        Me.txt_nva_makbuzno.TabIndex = 121
+        '
+        'msk_dat_makbuztarihi
+        '
+        Me.msk_dat_makbuztarihi.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.msk_dat_makbuztarihi.Location = New System.Drawing.Point(105, 3)
+        Me.msk_dat_makbuztarihi.Mask = "00/00/0000"
+        Me.msk_dat_makbuztarihi.Name = "msk_dat_makbuztarihi"
+        Me.msk_dat_makbuztarihi.Size = New System.Drawing.Size(69, 20)
+        Me.msk_dat_makbuztarihi.TabIndex = 41
+        Me.msk_dat_makbuztarihi.ValidatingType = GetType(Date)
+        '
+        'btnmakbuztarihsec
+        '
+        Me.btnmakbuztarihsec.BackgroundImage = CType(resources.GetObject("btnmakbuztarihsec.BackgroundImage"), System.Drawing.Image)
+        Me.btnmakbuztarihsec.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.btnmakbuztarihsec.Image = CType(resources.GetObject("btnmakbuztarihsec.Image"), System.Drawing.Image)
+        Me.btnmakbuztarihsec.Location = New System.Drawing.Point(175, 1)
+        Me.btnmakbuztarihsec.Name = "btnmakbuztarihsec"
+        Me.btnmakbuztarihsec.Size = New System.Drawing.Size(28, 25)
+        Me.btnmakbuztarihsec.TabIndex = 116
+        Me.btnmakbuztarihsec.UseVisualStyleBackColor = True
+        '
+        'Label14
+        '
+        Me.Label14.AutoSize = True
+        Me.Label14.Location = New System.Drawing.Point(24, 8)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(77, 13)
+        Me.Label14.TabIndex = 99
+        Me.Label14.Text = "Makbuz Tarihi:"
+        '
+        'Label15
+        '
+        Me.Label15.AutoSize = True
+        Me.Label15.Location = New System.Drawing.Point(36, 36)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(65, 13)
+        Me.Label15.TabIndex = 98
+        Me.Label15.Text = "Makbuz No:"
+        '
+        'dgv_tbl_kasaislem
+        '
+        Me.dgv_tbl_kasaislem.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.dgv_tbl_kasaislem.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells
+        Me.dgv_tbl_kasaislem.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.dgv_tbl_kasaislem.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgv_tbl_kasaislem.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.aidat_id, Me.daire_id, Me.makbuztarihi, Me.makbuzno, Me.daireno, Me.tutar, Me.aciklama, Me.yil_id, Me.ay_id})
+        Me.dgv_tbl_kasaislem.Location = New System.Drawing.Point(12, 301)
+        Me.dgv_tbl_kasaislem.Name = "dgv_tbl_kasaislem"
+        Me.dgv_tbl_kasaislem.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgv_tbl_kasaislem.Size = New System.Drawing.Size(1193, 179)
+        Me.dgv_tbl_kasaislem.TabIndex = 167
+        '
+        'aidat_id
+        '
+        Me.aidat_id.DataPropertyName = "aidat_id"
+        Me.aidat_id.HeaderText = "aidat_id"
+        Me.aidat_id.Name = "aidat_id"
+        Me.aidat_id.Visible = False
+        '
+        'daire_id
+        '
+        Me.daire_id.DataPropertyName = "daire_id"
+        Me.daire_id.HeaderText = "daire_id"
+        Me.daire_id.Name = "daire_id"
+        Me.daire_id.Visible = False
+        '
+        'makbuztarihi
+        '
+        Me.makbuztarihi.DataPropertyName = "makbuztarihi"
+        Me.makbuztarihi.HeaderText = "Makbuz Tarihi"
+        Me.makbuztarihi.Name = "makbuztarihi"
+        '
+        'makbuzno
+        '
+        Me.makbuzno.DataPropertyName = "makbuzno"
+        Me.makbuzno.HeaderText = "Makbuz No"
+        Me.makbuzno.Name = "makbuzno"
+        '
+        'daireno
+        '
+        Me.daireno.DataPropertyName = "daireno"
+        Me.daireno.HeaderText = "Daire No"
+        Me.daireno.Name = "daireno"
+        '
+        'tutar
+        '
+        Me.tutar.DataPropertyName = "tutar"
+        Me.tutar.HeaderText = "Tutar"
+        Me.tutar.Name = "tutar"
+        '
+        'aciklama
+        '
+        Me.aciklama.DataPropertyName = "aciklama"
+        Me.aciklama.HeaderText = "Açıklama"
+        Me.aciklama.Name = "aciklama"
+        '
+        'yil_id
+        '
+        Me.yil_id.DataPropertyName = "yil_id"
+        Me.yil_id.HeaderText = "yil_id"
+        Me.yil_id.Name = "yil_id"
+        Me.yil_id.Visible = False
+        '
+        'ay_id
+        '
+        Me.ay_id.DataPropertyName = "ay_id"
+        Me.ay_id.HeaderText = "ay_id"
+        Me.ay_id.Name = "ay_id"
+        Me.ay_id.Visible = False
+        '
+        'pnl_tbl_kasahareket
+        '
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.CheckBox1)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.Label5)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.txt_int_daire_id)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.ddl_int_ay_id)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.Label3)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.ddl_int_yil_id)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.Label2)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.btnmakbuznoolustur)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.txt_nva_daireno)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.Label16)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.Label7)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.Label8)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.txt_nva_soyad)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.txt_int_aidat_id)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.Label1)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.txt_mny_tutar)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.btncarikartac)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.txt_nva_ad)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.Label11)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.txt_nva_makbuzno)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.msk_dat_makbuztarihi)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.btnmakbuztarihsec)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.Label14)
+        Me.pnl_tbl_kasahareket.Controls.Add(Me.Label15)
+        Me.pnl_tbl_kasahareket.Location = New System.Drawing.Point(3, 2)
+        Me.pnl_tbl_kasahareket.Name = "pnl_tbl_kasahareket"
+        Me.pnl_tbl_kasahareket.Size = New System.Drawing.Size(1202, 161)
+        Me.pnl_tbl_kasahareket.TabIndex = 163
+        '
+        'CheckBox1
+        '
+        Me.CheckBox1.AutoSize = True
+        Me.CheckBox1.Location = New System.Drawing.Point(434, 86)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(136, 17)
+        Me.CheckBox1.TabIndex = 151
+        Me.CheckBox1.Text = "Gecikme Bedeli Uygula"
+        Me.CheckBox1.UseVisualStyleBackColor = True
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(469, 13)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(41, 13)
+        Me.Label5.TabIndex = 150
+        Me.Label5.Text = "daireid:"
+        Me.Label5.Visible = False
+        '
+        'txt_int_daire_id
+        '
+        Me.txt_int_daire_id.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.txt_int_daire_id.Enabled = False
+        Me.txt_int_daire_id.Location = New System.Drawing.Point(516, 10)
+        Me.txt_int_daire_id.Name = "txt_int_daire_id"
+        Me.txt_int_daire_id.ReadOnly = True
+        Me.txt_int_daire_id.Size = New System.Drawing.Size(100, 20)
+        Me.txt_int_daire_id.TabIndex = 149
+        Me.txt_int_daire_id.Visible = False
+        '
+        'ddl_int_ay_id
+        '
+        Me.ddl_int_ay_id.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ddl_int_ay_id.FormattingEnabled = True
+        Me.ddl_int_ay_id.Location = New System.Drawing.Point(105, 86)
+        Me.ddl_int_ay_id.Name = "ddl_int_ay_id"
+        Me.ddl_int_ay_id.Size = New System.Drawing.Size(98, 21)
+        Me.ddl_int_ay_id.TabIndex = 148
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(79, 89)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(22, 13)
+        Me.Label3.TabIndex = 147
+        Me.Label3.Text = "Ay:"
+        '
+        'ddl_int_yil_id
+        '
+        Me.ddl_int_yil_id.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.ddl_int_yil_id.FormattingEnabled = True
+        Me.ddl_int_yil_id.Location = New System.Drawing.Point(105, 59)
+        Me.ddl_int_yil_id.Name = "ddl_int_yil_id"
+        Me.ddl_int_yil_id.Size = New System.Drawing.Size(68, 21)
+        Me.ddl_int_yil_id.TabIndex = 146
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(78, 64)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(21, 13)
+        Me.Label2.TabIndex = 145
+        Me.Label2.Text = "Yıl:"
+        '
+        'btnmakbuznoolustur
+        '
+        Me.btnmakbuznoolustur.Image = CType(resources.GetObject("btnmakbuznoolustur.Image"), System.Drawing.Image)
+        Me.btnmakbuznoolustur.Location = New System.Drawing.Point(175, 32)
+        Me.btnmakbuznoolustur.Name = "btnmakbuznoolustur"
+        Me.btnmakbuznoolustur.Size = New System.Drawing.Size(22, 20)
+        Me.btnmakbuznoolustur.TabIndex = 135
+        Me.btnmakbuznoolustur.UseVisualStyleBackColor = True
+        '
+        'txt_nva_daireno
+        '
+        Me.txt_nva_daireno.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.txt_nva_daireno.Location = New System.Drawing.Point(328, 8)
+        Me.txt_nva_daireno.Name = "txt_nva_daireno"
+        Me.txt_nva_daireno.ReadOnly = True
+        Me.txt_nva_daireno.Size = New System.Drawing.Size(100, 20)
+        Me.txt_nva_daireno.TabIndex = 139
+        '
+        'Label16
+        '
+        Me.Label16.AutoSize = True
+        Me.Label16.Location = New System.Drawing.Point(272, 11)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(52, 13)
+        Me.Label16.TabIndex = 138
+        Me.Label16.Text = "Daire No:"
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(290, 86)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(35, 13)
+        Me.Label7.TabIndex = 134
+        Me.Label7.Text = "Tutar:"
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Location = New System.Drawing.Point(469, 141)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(41, 13)
+        Me.Label8.TabIndex = 133
+        Me.Label8.Text = "aidatid:"
+        Me.Label8.Visible = False
+        '
+        'txt_nva_soyad
+        '
+        Me.txt_nva_soyad.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.txt_nva_soyad.Location = New System.Drawing.Point(327, 57)
+        Me.txt_nva_soyad.Name = "txt_nva_soyad"
+        Me.txt_nva_soyad.Size = New System.Drawing.Size(100, 20)
+        Me.txt_nva_soyad.TabIndex = 137
+        '
+        'grbislem
+        '
+        Me.grbislem.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.grbislem.Controls.Add(Me.btnyeni)
+        Me.grbislem.Controls.Add(Me.btnkaydet)
+        Me.grbislem.Controls.Add(Me.btnkasaliste)
+        Me.grbislem.Location = New System.Drawing.Point(16, 247)
+        Me.grbislem.Name = "grbislem"
+        Me.grbislem.Size = New System.Drawing.Size(1189, 48)
+        Me.grbislem.TabIndex = 166
+        Me.grbislem.TabStop = False
+        '
+        'lbluyari
+        '
+        Me.lbluyari.AutoSize = True
+        Me.lbluyari.Location = New System.Drawing.Point(70, 172)
+        Me.lbluyari.Name = "lbluyari"
+        Me.lbluyari.Size = New System.Drawing.Size(0, 13)
+        Me.lbluyari.TabIndex = 162
+        '
+        'txt_nva_aciklama
+        '
+        Me.txt_nva_aciklama.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.txt_nva_aciklama.Location = New System.Drawing.Point(59, 190)
+        Me.txt_nva_aciklama.Multiline = True
+        Me.txt_nva_aciklama.Name = "txt_nva_aciklama"
+        Me.txt_nva_aciklama.Size = New System.Drawing.Size(760, 57)
+        Me.txt_nva_aciklama.TabIndex = 165
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(3, 194)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(53, 13)
+        Me.Label4.TabIndex = 164
+        Me.Label4.Text = "Açıklama:"
+        '
+        'btnkasaliste
+        '
+        Me.btnkasaliste.Image = CType(resources.GetObject("btnkasaliste.Image"), System.Drawing.Image)
+        Me.btnkasaliste.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnkasaliste.Location = New System.Drawing.Point(305, 12)
+        Me.btnkasaliste.Name = "btnkasaliste"
+        Me.btnkasaliste.Size = New System.Drawing.Size(83, 26)
+        Me.btnkasaliste.TabIndex = 146
+        Me.btnkasaliste.Text = "&Aidat Liste"
+        Me.btnkasaliste.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnkasaliste.UseVisualStyleBackColor = True
+        '
+        'btnyeni
+        '
+        Me.btnyeni.Image = CType(resources.GetObject("btnyeni.Image"), System.Drawing.Image)
+        Me.btnyeni.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnyeni.Location = New System.Drawing.Point(188, 10)
+        Me.btnyeni.Name = "btnyeni"
+        Me.btnyeni.Size = New System.Drawing.Size(50, 30)
+        Me.btnyeni.TabIndex = 147
+        Me.btnyeni.Text = "Yeni"
+        Me.btnyeni.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnyeni.UseVisualStyleBackColor = True
+        '
+        'btnkaydet
+        '
+        Me.btnkaydet.Image = CType(resources.GetObject("btnkaydet.Image"), System.Drawing.Image)
+        Me.btnkaydet.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnkaydet.Location = New System.Drawing.Point(238, 10)
+        Me.btnkaydet.Name = "btnkaydet"
+        Me.btnkaydet.Size = New System.Drawing.Size(61, 30)
+        Me.btnkaydet.TabIndex = 148
+        Me.btnkaydet.Text = "Kaydet"
+        Me.btnkaydet.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnkaydet.UseVisualStyleBackColor = True
+        '
+        'frmhrkaidat
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.AliceBlue
+        Me.ClientSize = New System.Drawing.Size(1212, 487)
+        Me.Controls.Add(Me.dgv_tbl_kasaislem)
+        Me.Controls.Add(Me.pnl_tbl_kasahareket)
+        Me.Controls.Add(Me.grbislem)
+        Me.Controls.Add(Me.lbluyari)
+        Me.Controls.Add(Me.txt_nva_aciklama)
+        Me.Controls.Add(Me.Label4)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "frmhrkaidat"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Aidat"
+        CType(Me.dgv_tbl_kasaislem, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnl_tbl_kasahareket.ResumeLayout(False)
+        Me.pnl_tbl_kasahareket.PerformLayout()
+        Me.grbislem.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents txt_int_aidat_id As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents txt_mny_tutar As TextBox
+    Friend WithEvents btncarikartac As Button
+    Friend WithEvents txt_nva_ad As TextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents txt_nva_makbuzno As TextBox
+    Friend WithEvents msk_dat_makbuztarihi As MaskedTextBox
+    Friend WithEvents btnmakbuztarihsec As Button
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents dgv_tbl_kasaislem As DataGridView
+    Friend WithEvents pnl_tbl_kasahareket As Panel
+    Friend WithEvents btnmakbuznoolustur As Button
+    Friend WithEvents txt_nva_daireno As TextBox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents txt_nva_soyad As TextBox
+    Friend WithEvents grbislem As GroupBox
+    Friend WithEvents lbluyari As Label
+    Friend WithEvents txt_nva_aciklama As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents ddl_int_ay_id As ComboBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents ddl_int_yil_id As ComboBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents aidat_id As DataGridViewTextBoxColumn
+    Friend WithEvents daire_id As DataGridViewTextBoxColumn
+    Friend WithEvents makbuztarihi As DataGridViewTextBoxColumn
+    Friend WithEvents makbuzno As DataGridViewTextBoxColumn
+    Friend WithEvents daireno As DataGridViewTextBoxColumn
+    Friend WithEvents tutar As DataGridViewTextBoxColumn
+    Friend WithEvents aciklama As DataGridViewTextBoxColumn
+    Friend WithEvents yil_id As DataGridViewTextBoxColumn
+    Friend WithEvents ay_id As DataGridViewTextBoxColumn
+    Friend WithEvents Label5 As Label
+    Friend WithEvents txt_int_daire_id As TextBox
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents btnyeni As Button
+    Friend WithEvents btnkaydet As Button
+    Friend WithEvents btnkasaliste As Button
+End Class
