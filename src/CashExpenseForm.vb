@@ -4,7 +4,7 @@ Imports System.Data.SqlClient
 ''' Entry screen for a single expense receipt in hrk_gelirgider. Errors are shown in lbluyari rather
 ''' than thrown.
 ''' </summary>
-Public Class CashExpenseForm
+Public Class frmhrkgider
 
     Dim opr1 As operator1 = New operator1
     Dim vtb As New veritabani

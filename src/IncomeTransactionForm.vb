@@ -5,7 +5,7 @@ Imports System.Globalization
 ''' Entry form for one receipt. An empty txt_int_gelirgider_id means a new receipt; any other value
 ''' means the shown row is being edited.
 ''' </summary>
-Public Class IncomeTransactionForm
+Public Class frmhrkgelir
 
 
     Dim opr1 As New operator1

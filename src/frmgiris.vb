@@ -103,6 +103,7 @@ Public Class frmgiris
 
     Private Sub frmgiris_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         grpserver.Visible = False
+        txtserver.Text = My.Settings.ServerName
         If String.IsNullOrEmpty(txtserver.Text) Then
             txtserver.Text = "203.0.113.27"
 
