@@ -36,7 +36,7 @@ Public Class frmhrkaidat
                 mysqlkomut.Parameters.Add("@makbuztarihi", SqlDbType.Date).Value = msk_dat_makbuztarihi.Text
                 mysqlkomut.Parameters.Add("@yil_id", SqlDbType.Int).Value = ddl_int_yil_id.SelectedValue
                 mysqlkomut.Parameters.Add("@ay_id", SqlDbType.Int).Value = ddl_int_ay_id.SelectedValue
-                mysqlkomut.Parameters.Add("@daire_id", SqlDbType.Int).Value = txt_nva_daireno.Text
+                mysqlkomut.Parameters.Add("@daire_id", SqlDbType.Int).Value = txt_int_daire_id.Text
                 mysqlkomut.Parameters.Add("@tutar", SqlDbType.Float).Value = txt_mny_tutar.Text
                 mysqlkomut.Parameters.Add("@aciklama", SqlDbType.NVarChar).Value = txt_nva_aciklama.Text
                 mysqlkomut.Connection.Open()
@@ -89,7 +89,7 @@ Public Class frmhrkaidat
             mysqlkomut.Parameters.Add("@makbuztarihi", SqlDbType.Date).Value = msk_dat_makbuztarihi.Text
             mysqlkomut.Parameters.Add("@yil_id", SqlDbType.Int).Value = ddl_int_yil_id.SelectedValue
             mysqlkomut.Parameters.Add("@ay_id", SqlDbType.Int).Value = ddl_int_ay_id.SelectedValue
-            mysqlkomut.Parameters.Add("@daire_id", SqlDbType.Int).Value = txt_nva_daireno.Text
+            mysqlkomut.Parameters.Add("@daire_id", SqlDbType.Int).Value = txt_int_daire_id.Text
             mysqlkomut.Parameters.Add("@tutar", SqlDbType.Float).Value = txt_mny_tutar.Text
             mysqlkomut.Parameters.Add("@aciklama", SqlDbType.NVarChar).Value = txt_nva_aciklama.Text
             mysqlkomut.Parameters.Add("@aidat_id", SqlDbType.Int).Value = txt_int_aidat_id.Text

@@ -209,7 +209,7 @@ Public Class frmkullanici
                     Me.txt_nva_email.Text = dr.Item("email").ToString()
 
 
-                    Me.PermissionComboBox.SelectedValue = dr.Item("kullaniciyetki_id").ToString()
+                    Me.PermissionComboBox.SelectedValue = dr.Item("kullaniciyetki_id")
 
                 Next
             End If

@@ -326,6 +326,8 @@ Public Class Frmlstgelirgider
         vtb.tarihduzelt(msk_dat_makbuztarihi)
         vtb.tarihduzelt(msk_dat_makbuztarihi1)
         ddl_int_islemturu_id.SelectedValue = 0
+        ' On Mono a bound combo cleared from a later item lands on the first one; again clears it.
+        ddl_int_islemturu_id.SelectedValue = 0
         txt_nva_makbuzno.Focus()
     End Sub
 

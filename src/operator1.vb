@@ -2,8 +2,8 @@ Imports System.Data.SqlClient
 
 ''' <summary>
 ''' Shared by the forms: fills the lookup combos and runs a command over the inputs of a panel.
-''' A panel is named pnl_tbl_&lt;table&gt; and an input &lt;kind&gt;_&lt;type&gt;_&lt;column&gt;, so
-''' txt_nva_ad is the text column ad and txt_int_kat the integer column kat.
+''' A panel is named pnl_&lt;table&gt; (pnl_tbl_daire) and an input &lt;kind&gt;_&lt;type&gt;_&lt;column&gt;,
+''' so txt_nva_ad is the text column ad and txt_int_kat the integer column kat.
 ''' </summary>
 Public Class operator1
     Dim vtb As New veritabani
@@ -49,7 +49,7 @@ Public Class operator1
         Dim dt As DataTable = Nothing
         Select Case komut
             Case "sorgula"
-                Dim sql As String = "select * from " & pnl.Name.Substring(8) & " where 1=1"
+                Dim sql As String = "select * from " & pnl.Name.Substring(4) & " where 1=1"
                 Dim parametreler As New List(Of SqlParameter)
                 For Each cnt As Control In pnl.Controls
                     If girdi(cnt) AndAlso cnt.Name Like "???_???_*" AndAlso cnt.Text <> "" Then
@@ -66,7 +66,11 @@ Public Class operator1
                 dt = vtb.oku_tabloya(sql & " order by " & anahtar, parametreler.ToArray())
             Case "temizle"
                 For Each cnt As Control In pnl.Controls
-                    If girdi(cnt) Then cnt.Text = ""
+                    If TypeOf cnt Is ComboBox Then
+                        CType(cnt, ComboBox).SelectedIndex = -1
+                    ElseIf TypeOf cnt Is TextBoxBase Then
+                        cnt.Text = ""
+                    End If
                 Next
         End Select
         Return dt
