@@ -196,4 +196,17 @@ Public Class AidatTestleri
                      Assert.Equal({ad & "a", ad & "b"}, Degerler(r.dgv_tbl_kasaislem, "ad").Where(Function(a) a.StartsWith(ad)))
                  End Sub)
     End Sub
+    <Fact>
+    Public Sub Tarih_secici_makbuz_tarihini_yazar_Yeni_bugune_doner()
+        Calistir(Sub()
+                     Giris().ÜyeTakipToolStripMenuItem.PerformClick()
+                     Dim f As frmhrkaidat = Global.Apartman.My.MyProject.Forms.frmhrkaidat
+                     f.txt_nva_ad.Text = "X"
+                     f.btnmakbuztarihsec.PerformClick()
+                     Global.Apartman.My.MyProject.Forms.frmtarihsaat.dtp_dat_tarih.Value = New Date(2025, 3, 9)
+                     Assert.Equal("09.03.2025", f.msk_dat_makbuztarihi.Text)
+                     f.btnyeni.PerformClick()
+                     Assert.Equal({Date.Now.ToString("dd.MM.yyyy"), "", "", "0"}, {f.msk_dat_makbuztarihi.Text, f.txt_nva_ad.Text, f.txt_nva_makbuzno.Text, f.txt_mny_tutar.Text})
+                 End Sub)
+    End Sub
 End Class

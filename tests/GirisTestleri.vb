@@ -50,4 +50,32 @@ Public Class GirisTestleri
                      Assert.True(f.Visible)
                  End Sub)
     End Sub
+    <Fact>
+    Public Sub Cikis_ana_pencereyi_ve_programi_kapatir()
+        Calistir(Sub()
+                     Dim ana As frmapartman = Giris()
+                     Dim girisEkrani As frmgiris = Global.Apartman.My.MyProject.Forms.frmgiris
+                     ana.ÇıkışToolStripMenuItem.PerformClick()
+                     Assert.True(ana.IsDisposed)
+                     Assert.True(girisEkrani.IsDisposed)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Demo_siniri_asilinca_uyarir_ve_programi_kapatir()
+        Calistir(Sub()
+                     Giris().Close()
+                     Call New veritabani().islem("delete from hrk_aidat")
+                     For i As Integer = 1 To 201
+                         Call New veritabani().islem("insert into hrk_aidat(makbuzno) values('" & i & "')")
+                     Next
+                     Dim girisEkrani As frmgiris = Global.Apartman.My.MyProject.Forms.frmgiris
+                     Try
+                         Assert.StartsWith("Programın Demo Sürümünü Kullanıyorsunuz", Mesaj(Sub() Giris()))
+                         Assert.True(girisEkrani.IsDisposed)
+                     Finally
+                         Call New veritabani().islem("delete from hrk_aidat")
+                     End Try
+                 End Sub)
+    End Sub
 End Class
