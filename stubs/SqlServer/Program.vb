@@ -144,7 +144,7 @@ Module Program
                         w.Write(CByte(&HE3)) : w.Write(CUShort(1 + yeni.Length + eski.Length)) : w.Write(tur) : w.Write(yeni) : w.Write(eski)
                     End Sub
         ortam(1, BVarchar("apartman"), BVarchar("master"))
-        ortam(7, {5, 9, 4, &HD0, 0, &H34}, {0})
+        ortam(7, New Byte() {5}.Concat(harmanlama).ToArray(), {0})
         ortam(4, BVarchar(PaketBoyu.ToString()), BVarchar(PaketBoyu.ToString()))
         Dim ad As Byte() = BVarchar("Microsoft SQL Server")
         w.Write(CByte(&HAD)) : w.Write(CUShort(1 + 4 + ad.Length + 4)) : w.Write(CByte(1))
@@ -206,7 +206,7 @@ Module Program
     Function Deger(ByVal r As BinaryReader) As Object
         Dim tip As Byte = r.ReadByte()
         Select Case tip
-            Case &HE7, &HEF
+            Case &HE7
                 Dim uzunluk As UShort = r.ReadUInt16()
                 r.ReadBytes(5)
                 If uzunluk = &HFFFF Then
@@ -302,7 +302,7 @@ Module Program
                 If TypeOf d Is Double Then
                     tip = "float"
                 ElseIf TypeOf d Is Long AndAlso tip <> "float" Then
-                    tip = If(tip = "bigint" OrElse CLng(d) > Integer.MaxValue OrElse CLng(d) < Integer.MinValue, "bigint", "int")
+                    tip = "int"
                 ElseIf TypeOf d Is String AndAlso tip Is Nothing Then
                     tip = If(bildirilen.StartsWith("date"), "date", "nvarchar")
                 End If
@@ -318,7 +318,6 @@ Module Program
             w.Write(0) : w.Write(CUShort(1))
             Select Case tipler(i)
                 Case "int" : w.Write(New Byte() {&H26, 4})
-                Case "bigint" : w.Write(New Byte() {&H26, 8})
                 Case "float" : w.Write(New Byte() {&H6D, 8})
                 Case "date" : w.Write(CByte(&H28))
                 Case Else : w.Write(CByte(&HE7)) : w.Write(CUShort(8000)) : w.Write(harmanlama)
@@ -341,8 +340,6 @@ Module Program
                     w.Write(CByte(0))
                 ElseIf tipler(i) = "int" Then
                     w.Write(CByte(4)) : w.Write(CInt(d))
-                ElseIf tipler(i) = "bigint" Then
-                    w.Write(CByte(8)) : w.Write(CLng(d))
                 ElseIf tipler(i) = "float" Then
                     w.Write(CByte(8)) : w.Write(CDbl(d))
                 Else
