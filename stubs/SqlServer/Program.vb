@@ -180,15 +180,20 @@ Module Program
         If r.ReadUInt16() <> &HFFFF Then Return Hata("Only sp_executesql is served.", 2812, True)
         r.ReadUInt16() : r.ReadUInt16()
         Dim degerler As New List(Of KeyValuePair(Of String, Object))
+        Dim verilmeyen As String = Nothing
         Try
             While r.BaseStream.Position < r.BaseStream.Length
                 Dim ad As String = Encoding.Unicode.GetString(r.ReadBytes(r.ReadByte() * 2))
-                r.ReadByte()
+                ' Status 0x02: the parameter was given no value, which SQL Server refuses.
+                If (r.ReadByte() And &H2) <> 0 AndAlso verilmeyen Is Nothing Then verilmeyen = ad
                 degerler.Add(New KeyValuePair(Of String, Object)(ad, Deger(r)))
             End While
         Catch ex As NotSupportedException
             Return Hata(ex.Message, 50000, True)
         End Try
+        If verilmeyen IsNot Nothing Then
+            Return Hata("The parameterized query '(" & CStr(degerler(1).Value) & ")" & CStr(degerler(0).Value) & "' expects the parameter '" & verilmeyen & "', which was not supplied.", 8178, True)
+        End If
         Dim tanimli As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
         For Each m As Match In Regex.Matches(If(degerler.Count > 1, CStr(degerler(1).Value), ""), "(?:^|,)\s*(@\w+)")
             If Not tanimli.Add(m.Groups(1).Value) Then
