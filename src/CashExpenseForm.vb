@@ -18,23 +18,24 @@ Public Class frmhrkgider
             If txt_int_gelirgider_id.Text = "" Then
                 lbluyari.Text = ""
                 Dim KOMUT As New SqlCommand
-                For z As Integer = 2 To 3
-                    lbluyari.Text = ""
-                    KOMUT.Connection = vtb.bag
+                lbluyari.Text = ""
+                KOMUT.Connection = vtb.bag
 
-                    KOMUT.CommandText = "set dateformat dmy insert into hrk_gelirgider(makbuzno,makbuztarihi,islemturu_id,hareket_id,firma_id,tutar,aciklama) values(@makbuzno,@makbuztarihi,@islemturu_id,@hareket_id,@firma_id,@tutar,@aciklama)"
-                    KOMUT.Parameters.Add("@makbuzno", SqlDbType.NVarChar).Value = txt_nva_makbuzno.Text
-                    KOMUT.Parameters.Add("@makbuztarihi", SqlDbType.Date).Value = msk_dat_makbuztarihi.Text
-                    KOMUT.Parameters.Add("@islemturu_id", SqlDbType.Int).Value = ddl_int_islemturu_id.SelectedValue
-                    KOMUT.Parameters.Add("@hareket_id", SqlDbType.Int).Value = ddl_int_hareket_id.SelectedValue
-                    KOMUT.Parameters.Add("@firma_id", SqlDbType.Int).Value = txt_int_firma_id.Text
-                    KOMUT.Parameters.Add("@tutar", SqlDbType.Float).Value = txt_mny_tutar.Text
-                    KOMUT.Parameters.Add("@aciklama", SqlDbType.NVarChar).Value = txt_nva_aciklama.Text
-                    KOMUT.Connection.Open()
+                KOMUT.CommandText = "set dateformat dmy insert into hrk_gelirgider(makbuzno,makbuztarihi,islemturu_id,hareket_id,firma_id,tutar,aciklama) values(@makbuzno,@makbuztarihi,@islemturu_id,@hareket_id,@firma_id,@tutar,@aciklama)"
+                KOMUT.Parameters.Add("@makbuzno", SqlDbType.NVarChar).Value = txt_nva_makbuzno.Text
+                KOMUT.Parameters.Add("@makbuztarihi", SqlDbType.Date).Value = msk_dat_makbuztarihi.Text
+                KOMUT.Parameters.Add("@islemturu_id", SqlDbType.Int).Value = ddl_int_islemturu_id.SelectedValue
+                KOMUT.Parameters.Add("@hareket_id", SqlDbType.Int).Value = ddl_int_hareket_id.SelectedValue
+                KOMUT.Parameters.Add("@firma_id", SqlDbType.Int).Value = txt_int_firma_id.Text
+                KOMUT.Parameters.Add("@tutar", SqlDbType.Float).Value = txt_mny_tutar.Text
+                KOMUT.Parameters.Add("@aciklama", SqlDbType.NVarChar).Value = txt_nva_aciklama.Text
+                KOMUT.Connection.Open()
+                Try
                     KOMUT.ExecuteNonQuery()
+                Finally
                     KOMUT.Connection.Close()
+                End Try
 
-                Next
             Else
                 tahsilatguncelle()
             End If
@@ -61,8 +62,11 @@ Public Class frmhrkgider
             KOMUT.Parameters.Add("@aciklama", SqlDbType.NVarChar).Value = txt_nva_aciklama.Text
             KOMUT.Parameters.Add("@gelirgider_id", SqlDbType.Int).Value = txt_int_gelirgider_id.Text
             KOMUT.Connection.Open()
-            KOMUT.ExecuteNonQuery()
-            KOMUT.Connection.Close()
+            Try
+                KOMUT.ExecuteNonQuery()
+            Finally
+                KOMUT.Connection.Close()
+            End Try
         Catch ex As Exception
             lbluyari.Text = ex.Message
         End Try
@@ -243,9 +247,10 @@ Public Class frmhrkgider
     End Sub
 
     Private Sub btnkaydet_Click(sender As Object, e As EventArgs) Handles btnkaydet.Click
-        ' odemekaydet catches its own exceptions, so the form closes and the list reloads whether
-        ' or not the save succeeded.
+        ' odemekaydet catches its own exceptions; a failed save leaves its message in lbluyari and
+        ' keeps the form open.
         odemekaydet()
+        If lbluyari.Text <> "" Then Exit Sub
         Me.Close()
         Frmlstgelirgider.gelirgidergoster()
         Frmlstgelirgider.Show()
@@ -257,6 +262,7 @@ Public Class frmhrkgider
         ' mask, as in the grid click.
         msk_dat_makbuztarihi.Text = Now.ToShortDateString
         Call vtb.tarihduzelt(msk_dat_makbuztarihi)
+        txt_int_gelirgider_id.Text = ""
         txt_nva_makbuzno.Text = ""
         txt_int_firma_id.Text = ""
         txt_nva_firmaadi.Text = ""

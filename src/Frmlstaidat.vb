@@ -27,6 +27,7 @@ Public Class Frmlstaidat
             Next
 
         Catch ex As Exception
+            lbluyari.Text = ex.Message
         End Try
     End Sub
 
@@ -60,8 +61,11 @@ Public Class Frmlstaidat
             sqlsil.CommandText = "delete from hrk_aidat where aidat_id=@aidat_id"
             sqlsil.Parameters.Add("@aidat_id", SqlDbType.Int).Value = dgv_tbl_kasaislem.CurrentRow.Cells("aidat_id").Value
             sqlsil.Connection.Open()
-            sqlsil.ExecuteNonQuery()
-            sqlsil.Connection.Close()
+            Try
+                sqlsil.ExecuteNonQuery()
+            Finally
+                sqlsil.Connection.Close()
+            End Try
             ' After a delete the list reloads unfiltered, and any active filters are dropped from
             ' the grid.
             Call aidatgoster()
@@ -150,6 +154,7 @@ Public Class Frmlstaidat
             dt = vtb.oku_tabloya(sql)
             dgv_tbl_kasaislem.DataSource = dt
         Catch ex As Exception
+            lbluyari.Text = ex.Message
         End Try
     End Sub
 
@@ -161,7 +166,8 @@ Public Class Frmlstaidat
             sql = sql + "set dateformat dmy select * from view_aidat where aidat_id=" & id
             Return sql
         Catch ex As Exception
-
+            ' With no current row the error goes to the caller, which shows it.
+            Throw
         End Try
     End Function
 
@@ -231,16 +237,20 @@ Public Class Frmlstaidat
         End If
     End Sub
     Private Sub btnrapor_Click(sender As Object, e As EventArgs) Handles btnrapor.Click
-        Dim adp As New SqlDataAdapter(sorgula(), vtb.bag) 'da sql kısmıdır.
-        Dim ds As New DataSet
-        adp.Fill(ds)
-        Dim fr As New Report
-        fr.RegisterData(ds)
-        ' The report layout is loaded from a fixed path on the local disk.
-        fr.Load("c:\data\aidatrapor\rpaidat.frx")
-        ' AutoFillDataSet lets the report fill its data sources from the registered DataSet.
-        fr.AutoFillDataSet = True
-        fr.Show()
+        Try
+            Dim adp As New SqlDataAdapter(sorgula(), vtb.bag) 'da sql kısmıdır.
+            Dim ds As New DataSet
+            adp.Fill(ds)
+            Dim fr As New Report
+            fr.RegisterData(ds)
+            ' The report layout is loaded from a fixed path on the local disk.
+            fr.Load("c:\data\aidatrapor\rpaidat.frx")
+            ' AutoFillDataSet lets the report fill its data sources from the registered DataSet.
+            fr.AutoFillDataSet = True
+            fr.Show()
+        Catch ex As Exception
+            lbluyari.Text = ex.Message
+        End Try
     End Sub
     Sub tasarla()
         Try
@@ -251,6 +261,7 @@ Public Class Frmlstaidat
             fr.RegisterData(ds)
             fr.Design(True)
         Catch ex As Exception
+            lbluyari.Text = ex.Message
         End Try
     End Sub
 
@@ -345,6 +356,7 @@ Public Class Frmlstaidat
         Catch ex As System.Exception
             If ex.Message = "Nesne başvurusu bir nesnenin örneğine ayarlanmadı." Then
             End If
+            MessageBox.Show(ex.Message)
         End Try
     End Function
 

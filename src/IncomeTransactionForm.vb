@@ -23,30 +23,31 @@ Public Class frmhrkgelir
             If txt_int_gelirgider_id.Text = "" Then
                 lbluyari.Text = ""
                 Dim komut As New SqlCommand
-                For i As Integer = 2 To 3
-                    lbluyari.Text = ""
-                    komut.Connection = vtb.bag()
-                    komut.CommandText = "set dateformat dmy insert into hrk_gelirgider(makbuzno,makbuztarihi,islemturu_id,hareket_id,firma_id,tutar,aciklama) values(@makbuzno,@makbuztarihi,@islemturu_id,@hareket_id,@firma_id,@tutar,@aciklama)"
-                    komut.Parameters.Add("@makbuzno", SqlDbType.NVarChar).Value = txt_nva_makbuzno.Text
-                    komut.Parameters.Add("@makbuztarihi", SqlDbType.Date).Value = msk_dat_makbuztarihi.Text
-                    komut.Parameters.Add("@islemturu_id", SqlDbType.Int).Value = ddl_int_islemturu_id.SelectedValue
-                    komut.Parameters.Add("@hareket_id", SqlDbType.Int).Value = ddl_int_hareket_id.SelectedValue
-                    komut.Parameters.Add("@firma_id", SqlDbType.Int).Value = txt_int_firma_id.Text
-                    komut.Parameters.Add("@tutar", SqlDbType.Float).Value = txt_mny_tutar.Text
-                    komut.Parameters.Add("@aciklama", SqlDbType.NVarChar).Value = txt_nva_aciklama.Text
+                lbluyari.Text = ""
+                komut.Connection = vtb.bag()
+                komut.CommandText = "set dateformat dmy insert into hrk_gelirgider(makbuzno,makbuztarihi,islemturu_id,hareket_id,firma_id,tutar,aciklama) values(@makbuzno,@makbuztarihi,@islemturu_id,@hareket_id,@firma_id,@tutar,@aciklama)"
+                komut.Parameters.Add("@makbuzno", SqlDbType.NVarChar).Value = txt_nva_makbuzno.Text
+                komut.Parameters.Add("@makbuztarihi", SqlDbType.Date).Value = msk_dat_makbuztarihi.Text
+                komut.Parameters.Add("@islemturu_id", SqlDbType.Int).Value = ddl_int_islemturu_id.SelectedValue
+                komut.Parameters.Add("@hareket_id", SqlDbType.Int).Value = ddl_int_hareket_id.SelectedValue
+                komut.Parameters.Add("@firma_id", SqlDbType.Int).Value = txt_int_firma_id.Text
+                komut.Parameters.Add("@tutar", SqlDbType.Float).Value = txt_mny_tutar.Text
+                komut.Parameters.Add("@aciklama", SqlDbType.NVarChar).Value = txt_nva_aciklama.Text
 
-                    komut.Connection.Open()
+                komut.Connection.Open()
+                Try
                     komut.ExecuteNonQuery()
+                Finally
                     komut.Connection.Close()
+                End Try
 
-                Next
 
             Else
                 tahsilatguncelle()
             End If
         Catch ex As Exception
-            ' Errors are not rethrown. The message goes to lbluyari and the caller carries on as
-            ' if the save worked.
+            ' Errors are not rethrown. The message goes to lbluyari, and the caller keeps the form
+            ' open.
             lbluyari.Text = ex.Message
 
         End Try
@@ -70,8 +71,11 @@ Public Class frmhrkgelir
             komut.Parameters.Add("@gelirgider_id", SqlDbType.Int).Value = txt_int_gelirgider_id.Text
 
             komut.Connection.Open()
-            komut.ExecuteNonQuery()
-            komut.Connection.Close()
+            Try
+                komut.ExecuteNonQuery()
+            Finally
+                komut.Connection.Close()
+            End Try
         Catch ex As Exception
             lbluyari.Text = ex.Message
 
@@ -264,9 +268,10 @@ Public Class frmhrkgelir
     End Sub
 
     Private Sub btnkaydet_Click(sender As Object, e As EventArgs) Handles btnkaydet.Click
-        ' tahsilatkaydet does not rethrow, so the form closes and the list reloads whether or not
-        ' the save succeeded.
+        ' tahsilatkaydet does not rethrow; a failed save leaves its message in lbluyari and keeps
+        ' the form open.
         tahsilatkaydet()
+        If lbluyari.Text <> "" Then Exit Sub
         Me.Close()
         Frmlstgelirgider.gelirgidergoster()
         Frmlstgelirgider.Show()
@@ -275,6 +280,7 @@ Public Class frmhrkgelir
     Private Sub btnyeni_Click(sender As Object, e As EventArgs) Handles btnyeni.Click
         msk_dat_makbuztarihi.Text = Now.ToShortDateString()
         vtb.tarihduzelt(msk_dat_makbuztarihi)
+        txt_int_gelirgider_id.Text = ""
         txt_nva_makbuzno.Text = ""
         txt_int_firma_id.Text = ""
         txt_nva_firmaadi.Text = ""

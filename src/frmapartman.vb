@@ -59,6 +59,7 @@ Public Class frmapartman
             If (ex.Message = "Nesne başvurusu bir nesnenin örneğine ayarlanmadı.") Then
 
             End If
+            MessageBox.Show(ex.Message)
         End Try
     End Function
 
@@ -129,6 +130,7 @@ Public Class frmapartman
             If (ex.Message = "Nesne başvurusu bir nesnenin örneğine ayarlanmadı.") Then
 
             End If
+            MessageBox.Show(ex.Message)
         End Try
     End Function
 

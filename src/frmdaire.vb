@@ -83,8 +83,11 @@ Public Class frmdaire
                 sqkmt.Parameters.Add("@telefon", SqlDbType.NVarChar).Value = txt_nva_telefon.Text
 
                 sqkmt.Connection.Open()
-                sqkmt.ExecuteNonQuery()
-                sqkmt.Connection.Close()
+                Try
+                    sqkmt.ExecuteNonQuery()
+                Finally
+                    sqkmt.Connection.Close()
+                End Try
 
                 ' Reload the whole table so the grid shows the row just inserted.
                 sql = "select * from tbl_daire"
@@ -122,8 +125,11 @@ Public Class frmdaire
                 sqkmt.Parameters.Add("@telefon", SqlDbType.NVarChar).Value = txt_nva_telefon.Text
 
                 sqkmt.Connection.Open()
-                sqkmt.ExecuteNonQuery()
-                sqkmt.Connection.Close()
+                Try
+                    sqkmt.ExecuteNonQuery()
+                Finally
+                    sqkmt.Connection.Close()
+                End Try
 
                 sql = "select * from tbl_daire"
                 dt = vtb.oku_tabloya(sql)
@@ -161,8 +167,11 @@ Public Class frmdaire
 
                 sqkmt.Parameters.Add("@daire_id", SqlDbType.Int).Value = dgv_tbl_uye.CurrentRow.Cells("daire_id").Value
                 sqkmt.Connection.Open()
-                sqkmt.ExecuteNonQuery()
-                sqkmt.Connection.Close()
+                Try
+                    sqkmt.ExecuteNonQuery()
+                Finally
+                    sqkmt.Connection.Close()
+                End Try
                 ' Clear the inputs before reloading so they don't still show the deleted flat.
                 yeni()
                 sql = "select * from tbl_daire"

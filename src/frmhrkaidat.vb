@@ -15,8 +15,8 @@ Public Class frmhrkaidat
     Private childForm1 As ApartmentListForm = Nothing
     Private gecikmeUygulandi As Boolean = False
     ''' <summary>
-    ''' -1 means the amount has not been captured yet. The first checkbox change captures it, and
-    ''' nothing on this form resets it afterwards.
+    ''' The amount before the late fee: -1 until the box is first checked, and captured again each
+    ''' time it is checked.
     ''' </summary>
     Private orijinalTutar As Decimal = -1D
 
@@ -40,8 +40,11 @@ Public Class frmhrkaidat
                 mysqlkomut.Parameters.Add("@tutar", SqlDbType.Float).Value = txt_mny_tutar.Text
                 mysqlkomut.Parameters.Add("@aciklama", SqlDbType.NVarChar).Value = txt_nva_aciklama.Text
                 mysqlkomut.Connection.Open()
-                mysqlkomut.ExecuteNonQuery()
-                mysqlkomut.Connection.Close()
+                Try
+                    mysqlkomut.ExecuteNonQuery()
+                Finally
+                    mysqlkomut.Connection.Close()
+                End Try
 
             End If
         Catch ex As Exception
@@ -66,8 +69,11 @@ Public Class frmhrkaidat
                 mysqlkomut.Parameters.Add("@tutar", SqlDbType.Float).Value = txt_mny_tutar.Text
                 mysqlkomut.Parameters.Add("@aciklama", SqlDbType.NVarChar).Value = txt_nva_aciklama.Text
                 mysqlkomut.Connection.Open()
-                mysqlkomut.ExecuteNonQuery()
-                mysqlkomut.Connection.Close()
+                Try
+                    mysqlkomut.ExecuteNonQuery()
+                Finally
+                    mysqlkomut.Connection.Close()
+                End Try
 
             Else
                 ' When editing, only hrk_aidat is updated. The matching hrk_gelirgider row is left
@@ -94,8 +100,11 @@ Public Class frmhrkaidat
             mysqlkomut.Parameters.Add("@aciklama", SqlDbType.NVarChar).Value = txt_nva_aciklama.Text
             mysqlkomut.Parameters.Add("@aidat_id", SqlDbType.Int).Value = txt_int_aidat_id.Text
             mysqlkomut.Connection.Open()
-            mysqlkomut.ExecuteNonQuery()
-            mysqlkomut.Connection.Close()
+            Try
+                mysqlkomut.ExecuteNonQuery()
+            Finally
+                mysqlkomut.Connection.Close()
+            End Try
         Catch ex As Exception
             lbluyari.Text = ex.Message
         End Try
@@ -275,8 +284,8 @@ Public Class frmhrkaidat
             tutar = 0D
         End If
 
-        ' İlk açan check’te orijinali yakala
-        If orijinalTutar = -1D Then
+        ' Her işaretlemede orijinali yakala
+        If CheckBox1.Checked Then
             orijinalTutar = tutar
         End If
 
@@ -315,9 +324,13 @@ Public Class frmhrkaidat
 
     Private Sub btnkaydet_Click(sender As Object, e As EventArgs) Handles btnkaydet.Click
         ' Order matters here. For a new payment, both subs insert a row. For an existing payment,
-        ' aidatkaydet skips and tahsilatkaydet updates, so each case writes only once.
+        ' aidatkaydet skips and tahsilatkaydet updates, so each case writes only once. A failed
+        ' step leaves its message in lbluyari, stops the save and keeps the form open.
+        lbluyari.Text = ""
         aidatkaydet()
+        If lbluyari.Text <> "" Then Exit Sub
         tahsilatkaydet()
+        If lbluyari.Text <> "" Then Exit Sub
         Me.Close()
         ' Refreshes the list before it is shown, so the saved payment appears in it.
         Frmlstaidat.aidatgoster()
@@ -328,6 +341,7 @@ Public Class frmhrkaidat
     Private Sub btnyeni_Click(sender As Object, e As EventArgs) Handles btnyeni.Click
         msk_dat_makbuztarihi.Text = Now.ToShortDateString
         vtb.tarihduzelt(msk_dat_makbuztarihi)
+        txt_int_aidat_id.Text = ""
         txt_nva_makbuzno.Text = ""
 
         txt_nva_daireno.Text = ""

@@ -276,6 +276,7 @@ Partial Class frmkullanici
         Me.txt_nva_kullanicisifre.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txt_nva_kullanicisifre.Location = New System.Drawing.Point(95, 83)
         Me.txt_nva_kullanicisifre.Name = "txt_nva_kullanicisifre"
+        Me.txt_nva_kullanicisifre.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.txt_nva_kullanicisifre.Size = New System.Drawing.Size(100, 20)
         Me.txt_nva_kullanicisifre.TabIndex = 19
         '

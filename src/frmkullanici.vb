@@ -86,16 +86,23 @@ Public Class frmkullanici
         End Try
     End Sub
     Private Sub btnsil_Click(sender As Object, e As EventArgs) Handles btnsil.Click
-        Dim cmd As New SqlCommand
-        cmd.Connection = vtb.bag
-        cmd.CommandText = "delete from tbl_kullaniciaidat where kullanici_id=@kullanici_id"
+        Try
+            Dim cmd As New SqlCommand
+            cmd.Connection = vtb.bag
+            cmd.CommandText = "delete from tbl_kullaniciaidat where kullanici_id=@kullanici_id"
 
-        cmd.Parameters.Add("@kullanici_id", SqlDbType.Int).Value = dgv_tbl_carikart.CurrentRow.Cells("kullanici_id").Value
-        cmd.Connection.Open()
-        cmd.ExecuteNonQuery()
-        cmd.Connection.Close()
-        Call ResetForm()
-        Call sorgula()
+            cmd.Parameters.Add("@kullanici_id", SqlDbType.Int).Value = dgv_tbl_carikart.CurrentRow.Cells("kullanici_id").Value
+            cmd.Connection.Open()
+            Try
+                cmd.ExecuteNonQuery()
+            Finally
+                cmd.Connection.Close()
+            End Try
+            Call ResetForm()
+            Call sorgula()
+        Catch ex As Exception
+            Me.lbluyari.Text = ex.Message
+        End Try
     End Sub
     Private Sub btnguncelle_Click(sender As Object, e As EventArgs) Handles btnguncelle.Click
         Try

@@ -95,8 +95,11 @@ Public Class Frmlstgelirgider
             ' record is deleted before the list and totals reload.
             cmd_spr.Parameters.Add("@gelirgider_id", SqlDbType.Int).Value = dgv_tbl_kasaislem.CurrentRow.Cells("gelirgider_id").Value
             cmd_spr.Connection.Open()
-            cmd_spr.ExecuteNonQuery()
-            cmd_spr.Connection.Close()
+            Try
+                cmd_spr.ExecuteNonQuery()
+            Finally
+                cmd_spr.Connection.Close()
+            End Try
             gelirgidergoster()
         Catch ex As Exception
             lbluyari.Text = ex.Message
@@ -190,7 +193,7 @@ Public Class Frmlstgelirgider
     End Sub
     ''' <summary>
     ''' Builds a query for the selected record only, so the report and designer receive one receipt.
-    ''' With no current row the function returns Nothing.
+    ''' With no current row the error goes to the caller, which shows it.
     ''' </summary>
     Public Function sorgula()
         Try
@@ -199,6 +202,7 @@ Public Class Frmlstgelirgider
             sql = sql & "set dateformat dmy select * from view_gelirgider where gelirgider_id=" & id
             Return sql
         Catch ex As Exception
+            Throw
         End Try
     End Function
 
@@ -288,15 +292,19 @@ Public Class Frmlstgelirgider
     End Sub
 
     Private Sub btnrapor_Click(sender As Object, e As EventArgs) Handles btnrapor.Click
-        Dim da As New SqlDataAdapter(sorgula, vtb.bag)
-        Dim ds As New DataSet
-        da.Fill(ds)
+        Try
+            Dim da As New SqlDataAdapter(sorgula, vtb.bag)
+            Dim ds As New DataSet
+            da.Fill(ds)
 
-        Dim repform As New FastReport.Report
-        repform.RegisterData(ds)
-        repform.Load("c:\data\aidatrapor\rpgelirgider.frx")
-        repform.AutoFillDataSet = True
-        repform.Show()
+            Dim repform As New FastReport.Report
+            repform.RegisterData(ds)
+            repform.Load("c:\data\aidatrapor\rpgelirgider.frx")
+            repform.AutoFillDataSet = True
+            repform.Show()
+        Catch ex As Exception
+            lbluyari.Text = ex.Message
+        End Try
     End Sub
 
     Sub tasarla()
@@ -309,6 +317,7 @@ Public Class Frmlstgelirgider
             repform.RegisterData(ds)
             repform.Design(True)
         Catch ex As Exception
+            lbluyari.Text = ex.Message
         End Try
     End Sub
 
@@ -374,8 +383,8 @@ Public Class Frmlstgelirgider
         Dim sira As Integer = 0
         Try
             ' CONVERT(int, makbuzno) fails if any stored receipt number for this type is not
-            ' numeric. The Catch then ends the function without a Return, so the caller gets
-            ' Nothing.
+            ' numeric. The Catch then shows the error and ends the function without a Return, so
+            ' the caller gets Nothing.
             Dim sorgu As String = "select MAX(CONVERT(int,makbuzno)) AS makbuzno from hrk_gelirgider where islemturu_id=" & kasaislemturu.ToString
             dt = vtb.oku_tabloya(sorgu)
             dr = dt.Rows(0)
@@ -393,6 +402,7 @@ Public Class Frmlstgelirgider
         Catch ex As Exception
             If ex.Message = "Nesne başvurusu bir nesnenin örneğine ayarlanmadı." Then
             End If
+            MessageBox.Show(ex.Message)
         End Try
     End Function
 

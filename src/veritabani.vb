@@ -39,8 +39,11 @@ Public Class veritabani
         Dim baglanti As SqlConnection = bag()
         Dim da As New SqlDataAdapter(komut, baglanti)
         baglanti.Open()
-        da.Fill(dt)
-        baglanti.Close()
+        Try
+            da.Fill(dt)
+        Finally
+            baglanti.Close()
+        End Try
         Return dt
     End Function
     Public Function oku_tabloya(ByVal komut As String, ByVal parametreler As SqlParameter()) As DataTable
@@ -51,8 +54,11 @@ Public Class veritabani
         ' passed to a second call.
         da.SelectCommand.Parameters.AddRange(parametreler)
         baglanti.Open()
-        da.Fill(dt)
-        baglanti.Close()
+        Try
+            da.Fill(dt)
+        Finally
+            baglanti.Close()
+        End Try
         Return dt
     End Function
     Public Function oku_tabloya1(ByVal komut As String) As DataTable
@@ -73,10 +79,13 @@ Public Class veritabani
         Dim baglanti As SqlConnection = bag()
         baglanti.Open()
         Dim cmd As New SqlCommand(komut, baglanti)
-        cmd.ExecuteNonQuery()
-        baglanti.Close()
-        baglanti.Dispose()
-        cmd.Dispose()
+        Try
+            cmd.ExecuteNonQuery()
+        Finally
+            baglanti.Close()
+            baglanti.Dispose()
+            cmd.Dispose()
+        End Try
         Return komut
     End Function
 

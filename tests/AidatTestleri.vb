@@ -30,13 +30,16 @@ Public Class AidatTestleri
                      Assert.Equal(Date.Now.Year.ToString(), f.ddl_int_yil_id.Text)
                      Assert.Equal(Date.Now.Month, CInt(f.ddl_int_ay_id.SelectedValue))
                      Assert.Equal(Date.Now.ToString("dd.MM.yyyy"), f.msk_dat_makbuztarihi.Text)
+                     f.txt_mny_tutar.Text = "150"
+                     f.txt_nva_aciklama.Text = ad
+                     f.btnkaydet.PerformClick()
+                     Assert.True(f.Visible AndAlso f.lbluyari.Text <> "")
+                     Assert.Empty(Sql("select * from hrk_gelirgider where aciklama='" & ad & "'").Rows)
                      f.btncarikartac.PerformClick()
                      Dim liste As ApartmentListForm = Application.OpenForms.OfType(Of ApartmentListForm)().First()
                      liste.txtara.Text = no
                      Tikla(liste.dgv_tbl_malzemeliste, Satir(liste.dgv_tbl_malzemeliste, "daireno", no))
                      Assert.Equal(ad, f.txt_nva_ad.Text)
-                     f.txt_mny_tutar.Text = "150"
-                     f.txt_nva_aciklama.Text = ad
                      f.btnkaydet.PerformClick()
                      Dim l As Frmlstaidat = Global.Apartman.My.MyProject.Forms.Frmlstaidat
                      Dim i As Integer = Satir(l.dgv_tbl_kasaislem, "aciklama", ad)
@@ -107,6 +110,11 @@ Public Class AidatTestleri
                      f.ddl_int_yil_id.Text = (Date.Now.Year + 1).ToString()
                      f.CheckBox1.Checked = True
                      Assert.Equal(200D, CDec(f.txt_mny_tutar.Text))
+                     f.CheckBox1.Checked = False
+                     f.ddl_int_yil_id.Text = once.Year.ToString()
+                     f.txt_mny_tutar.Text = "100"
+                     f.CheckBox1.Checked = True
+                     Assert.Equal(115D, CDec(f.txt_mny_tutar.Text))
                  End Sub)
     End Sub
 
@@ -174,6 +182,9 @@ Public Class AidatTestleri
                      Dim kolonlar = tasarim.Controls.OfType(Of TreeView)().Single().Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToList()
                      Assert.Equal(Tablo(l.dgv_tbl_kasaislem).Columns.Count, kolonlar.Count)
                      Assert.Contains("makbuzno", kolonlar)
+                     l.txt_nva_adsoyad.Text = "yok" & ad
+                     l.btnrapor.PerformClick()
+                     Assert.NotEqual("", l.lbluyari.Text)
                  End Sub)
     End Sub
 

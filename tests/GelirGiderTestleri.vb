@@ -35,8 +35,12 @@ Public Class GelirGiderTestleri
                      Assert.Equal({1, 1}, {CInt(f.ddl_int_islemturu_id.SelectedValue), CInt(f.ddl_int_hareket_id.SelectedValue)})
                      Assert.Equal(Date.Now.ToString("dd.MM.yyyy"), f.msk_dat_makbuztarihi.Text)
                      Dim no As String = f.txt_nva_makbuzno.Text
+                     f.txt_mny_tutar.Text = "1250"
+                     f.btnkaydet.PerformClick()
+                     Assert.True(f.Visible AndAlso f.lbluyari.Text <> "")
                      Doldur(f, ad, "1250", ad)
                      f.btnkaydet.PerformClick()
+                     Assert.Equal("", f.lbluyari.Text)
                      Dim kayit As DataTable = Sql("select makbuzno,islemturu_id,hareket_id,firma_id,tutar from hrk_gelirgider where aciklama='" & ad & "'")
                      Assert.Equal({no, "1", "1", CStr(firma_id), "1250"}, kayit.Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(d) d.ToString()))
                      Dim l As Frmlstgelirgider = Global.Apartman.My.MyProject.Forms.Frmlstgelirgider
@@ -53,8 +57,12 @@ Public Class GelirGiderTestleri
                      ana.ÜyeHesapListeToolStripMenuItem.PerformClick()
                      Dim f As frmhrkgider = Global.Apartman.My.MyProject.Forms.frmhrkgider
                      Assert.Equal({2, 2}, {CInt(f.ddl_int_islemturu_id.SelectedValue), CInt(f.ddl_int_hareket_id.SelectedValue)})
+                     f.txt_mny_tutar.Text = "80"
+                     f.btnkaydet.PerformClick()
+                     Assert.True(f.Visible AndAlso f.lbluyari.Text <> "")
                      Doldur(f, ad, "80", ad)
                      f.btnkaydet.PerformClick()
+                     Assert.Equal("", f.lbluyari.Text)
                      Assert.Equal({"2", "2", "80"}, Sql("select islemturu_id,hareket_id,tutar from hrk_gelirgider where aciklama='" & ad & "'").Rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(d) d.ToString()))
                      Dim l As Frmlstgelirgider = Global.Apartman.My.MyProject.Forms.Frmlstgelirgider
                      Assert.Equal(ad, Tablo(l.dgv_tbl_kasaislem).Rows(Satir(l.dgv_tbl_kasaislem, "aciklama", ad))("firmaadi"))
@@ -93,7 +101,14 @@ Public Class GelirGiderTestleri
                      l = Global.Apartman.My.MyProject.Forms.Frmlstgelirgider
                      Tikla(l.dgv_tbl_kasaislem, Satir(l.dgv_tbl_kasaislem, "aciklama", ad & "a"))
                      l.btnduzelt.PerformClick()
-                     Assert.Equal(ad & "a", Degerler(Global.Apartman.My.MyProject.Forms.frmhrkgelir.dgv_tbl_kasaislem, "aciklama").Single())
+                     gelir = Global.Apartman.My.MyProject.Forms.frmhrkgelir
+                     Assert.Equal(ad & "a", Degerler(gelir.dgv_tbl_kasaislem, "aciklama").Single())
+                     gelir.btnyeni.PerformClick()
+                     gelir.ddl_int_islemturu_id.SelectedValue = 1
+                     gelir.ddl_int_hareket_id.SelectedValue = 1
+                     Doldur(gelir, ad, "60", ad & "y")
+                     gelir.btnkaydet.PerformClick()
+                     Assert.Equal({1, 1}, {Sql("select * from hrk_gelirgider where aciklama='" & ad & "a'").Rows.Count, Sql("select * from hrk_gelirgider where aciklama='" & ad & "y'").Rows.Count})
                  End Sub)
     End Sub
 
@@ -167,6 +182,9 @@ Public Class GelirGiderTestleri
                      Assert.Equal({"77", ad, "777"}, {rapor.Rows.Cast(Of DataRow)().Single()("makbuzno").ToString(), rapor.Rows(0)("firmaadi").ToString(), rapor.Rows(0)("tutar").ToString()})
                      Dim tasarim As Form = Acilan(Sub() l.btntasarla.PerformClick(), Function(p) p.Text = "Tasarım")
                      Assert.Contains("firmaadi", tasarim.Controls.OfType(Of TreeView)().Single().Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+                     l.txt_nva_cariadi.Text = "yok" & ad
+                     l.btnrapor.PerformClick()
+                     Assert.NotEqual("", l.lbluyari.Text)
                  End Sub)
     End Sub
 End Class

@@ -147,6 +147,9 @@ Public Class TanimTestleri
                      Dim f As frmkullanici = Global.Apartman.My.MyProject.Forms.frmkullanici
                      Assert.Equal("", f.PermissionComboBox.Text)
                      Dim kod As String = "K" & Yeni()
+                     f.txtara.Text = "yok" & kod
+                     f.btnsil.PerformClick()
+                     Assert.NotEqual("", f.lbluyari.Text)
                      f.txt_nva_kullanicikod.Text = kod
                      f.txt_nva_ad.Text = "Ayşe"
                      f.txt_nva_soyad.Text = "Demir"
