@@ -73,7 +73,7 @@ Public Class frmkullanici
             Call ResetForm()
 
         Catch ex As Exception
-
+            Me.lbluyari.Text = ex.Message
         End Try
     End Sub
 
