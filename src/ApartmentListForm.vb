@@ -42,7 +42,7 @@ Public Class ApartmentListForm
 
     End Sub
 
-    Private Sub frmlstfirmaliste_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ApartmentListForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         sql = "select daire_id,daireno,ad,soyad from tbl_daire"
         dt = vtb.oku_tabloya(sql)
         dgv_tbl_malzemeliste.DataSource = dt

@@ -31,7 +31,7 @@ Public Class Frmlstaidat
         End Try
     End Sub
 
-    Private Sub Frmlstgelirgider_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frmlstaidat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         opr1.combo_doldur(ddl_int_yil_id, operator1.combotip.Year, 0, 0)
         opr1.combo_doldur(ddl_int_ay_id, operator1.combotip.Month2, 0, 0)
 
@@ -144,7 +144,7 @@ Public Class Frmlstaidat
         frmtarihsaat.Show()
     End Sub
 
-    Private Sub txt_nva_cariadi_TextChanged(sender As Object, e As EventArgs) Handles txt_nva_adsoyad.TextChanged
+    Private Sub txt_nva_adsoyad_TextChanged(sender As Object, e As EventArgs) Handles txt_nva_adsoyad.TextChanged
         Try
             sql = ""
             Dim Str As String = "%"
@@ -204,7 +204,7 @@ Public Class Frmlstaidat
         End Try
     End Sub
 
-    Private Sub ddl_int_islemturu_id_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ddl_int_ay_id.SelectedIndexChanged
+    Private Sub ddl_int_ay_id_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ddl_int_ay_id.SelectedIndexChanged
         Try
             sql = ""
 

@@ -11,7 +11,7 @@ Public Class frmapartman
 
     End Sub
 
-    Private Sub frmaidat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmapartman_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -60,7 +60,7 @@ Public Class frmfirma
         End If
     End Function
 
-    Private Sub btnkaydet_Click(sender As Object, e As EventArgs) Handles SaveButton.Click
+    Private Sub SaveButton_Click(sender As Object, e As EventArgs) Handles SaveButton.Click
         Try
             If verikontrol() Then
                 lbluyari.Text = ""
@@ -147,7 +147,7 @@ Public Class frmfirma
         End Try
     End Sub
 
-    Private Sub dgv_tbl_uye_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles CompaniesGrid.CellClick
+    Private Sub CompaniesGrid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles CompaniesGrid.CellClick
         Dim sql As String
         Dim uye_id As Integer
         Try
@@ -248,7 +248,7 @@ Public Class frmfirma
         vtb.altagecir(SaveButton, e)
     End Sub
 
-    Private Sub btnyeni_Click(sender As Object, e As EventArgs) Handles NewButton.Click
+    Private Sub NewButton_Click(sender As Object, e As EventArgs) Handles NewButton.Click
         ClearFields()
     End Sub
 

@@ -116,7 +116,7 @@ Public Class frmhrkaidat
             .combo_doldur(ddl_int_ay_id, operator1.combotip.Month2, 0, 0)
         End With
     End Sub
-    Private Sub frmhrkgelir_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmhrkaidat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         doldur()
         ddl_int_yil_id.Text = Date.Now.Year
         ddl_int_ay_id.SelectedValue = Date.Now.Month
@@ -131,7 +131,7 @@ Public Class frmhrkaidat
         Frmlstaidat.Show()
     End Sub
 
-    Private Sub txt_int_gelirgider_id_TextChanged(sender As Object, e As EventArgs) Handles txt_int_aidat_id.TextChanged
+    Private Sub txt_int_aidat_id_TextChanged(sender As Object, e As EventArgs) Handles txt_int_aidat_id.TextChanged
         Try
             Dim sorqu As String
             ' CInt throws when the box is blank. The empty Catch then leaves the grid unchanged.

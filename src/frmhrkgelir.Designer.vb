@@ -426,7 +426,7 @@ Partial Class frmhrkgelir
         Me.btnkaydet.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btnkaydet.UseVisualStyleBackColor = True
         '
-        'IncomeTransactionForm
+        'frmhrkgelir
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -439,7 +439,7 @@ Partial Class frmhrkgelir
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.pnl_tbl_kasahareket)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.Name = "IncomeTransactionForm"
+        Me.Name = "frmhrkgelir"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Gelir"
         CType(Me.dgv_tbl_kasaislem, System.ComponentModel.ISupportInitialize).EndInit()

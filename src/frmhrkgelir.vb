@@ -92,7 +92,7 @@ Public Class frmhrkgelir
 
     End Sub
 
-    Private Sub IncomeTransactionForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmhrkgelir_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         doldur()
 

@@ -426,7 +426,7 @@ Partial Class frmhrkgider
         Me.btnkaydet.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.btnkaydet.UseVisualStyleBackColor = True
         '
-        'CashExpenseForm
+        'frmhrkgider
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -439,7 +439,7 @@ Partial Class frmhrkgider
         Me.Controls.Add(Me.txt_nva_aciklama)
         Me.Controls.Add(Me.Label4)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
-        Me.Name = "CashExpenseForm"
+        Me.Name = "frmhrkgider"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Gider"
         CType(Me.dgv_tbl_kasaislem, System.ComponentModel.ISupportInitialize).EndInit()

@@ -78,7 +78,7 @@ Public Class frmhrkgider
 
 
     End Sub
-    Private Sub frmhrkgelir_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmhrkgider_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         doldur()
     End Sub
 

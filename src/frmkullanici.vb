@@ -15,11 +15,11 @@ Public Class frmkullanici
         Me.txt_nva_kullanicikod.Focus()
 
     End Sub
-    Private Sub btnyeni_Click(sender As Object, e As EventArgs) Handles NewButton.Click
+    Private Sub NewButton_Click(sender As Object, e As EventArgs) Handles NewButton.Click
         Call ResetForm()
     End Sub
 
-    Private Sub btnkaydet_Click(sender As Object, e As EventArgs) Handles SaveButton.Click
+    Private Sub SaveButton_Click(sender As Object, e As EventArgs) Handles SaveButton.Click
         Try
             Me.lbluyari.Text = ""
             Dim cmd As New SqlCommand
@@ -65,7 +65,7 @@ Public Class frmkullanici
         End Try
     End Sub
 
-    Private Sub frmcari_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmkullanici_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Call opr1.combo_doldur(Me.PermissionComboBox, operator1.combotip.yetki, 0, 0)
 
@@ -154,7 +154,7 @@ Public Class frmkullanici
 
     End Sub
 
-    Private Sub ddl_int_yetki_id_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PermissionComboBox.KeyPress
+    Private Sub PermissionComboBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PermissionComboBox.KeyPress
 
             Call vtb.altagecir(txt_nva_telefon, e)
 
