@@ -56,12 +56,12 @@ Public Class ApartmentListForm
         Try
 
             sql = ""
-            Dim sut As String = "%"
+            Dim yuzde As String = "%"
             ' Doubling single quotes keeps the typed text inside the SQL literal; the trailing %
             ' makes it a prefix match, so "12" finds flats 12 and 120.
             Dim aranan As String = txtara.Text.Replace("'", "''")
             sql = "set dateformat dmy " & _
-                   "select daire_id,daireno,ad,soyad from tbl_daire where(ad + ' ' + Soyad) like '" + aranan + sut + "' or daireno like '" + aranan + sut + "' "
+                   "select daire_id,daireno,ad,soyad from tbl_daire where(ad + ' ' + Soyad) like '" + aranan + yuzde + "' or daireno like '" + aranan + yuzde + "' "
             ' Empty search text lists every flat, as on load.
             If txtara.Text = "" Then
                 sql = "set dateformat dmy " & _

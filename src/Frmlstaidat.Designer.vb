@@ -38,7 +38,7 @@ Partial Class Frmlstaidat
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.ddl_int_ay_id = New System.Windows.Forms.ComboBox()
-        Me.txt_nva_makbuzno = New System.Windows.Forms.TextBox()
+        Me.txt_nva_daireno = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.btnsontarihsec = New System.Windows.Forms.Button()
         Me.grbislem = New System.Windows.Forms.GroupBox()
@@ -214,13 +214,13 @@ Partial Class Frmlstaidat
         Me.ddl_int_ay_id.Size = New System.Drawing.Size(106, 21)
         Me.ddl_int_ay_id.TabIndex = 241
         '
-        'txt_nva_makbuzno
+        'txt_nva_daireno
         '
-        Me.txt_nva_makbuzno.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.txt_nva_makbuzno.Location = New System.Drawing.Point(77, 9)
-        Me.txt_nva_makbuzno.Name = "txt_nva_makbuzno"
-        Me.txt_nva_makbuzno.Size = New System.Drawing.Size(100, 20)
-        Me.txt_nva_makbuzno.TabIndex = 240
+        Me.txt_nva_daireno.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.txt_nva_daireno.Location = New System.Drawing.Point(77, 9)
+        Me.txt_nva_daireno.Name = "txt_nva_daireno"
+        Me.txt_nva_daireno.Size = New System.Drawing.Size(100, 20)
+        Me.txt_nva_daireno.TabIndex = 240
         '
         'Label1
         '
@@ -416,7 +416,7 @@ Partial Class Frmlstaidat
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.ddl_int_ay_id)
-        Me.Controls.Add(Me.txt_nva_makbuzno)
+        Me.Controls.Add(Me.txt_nva_daireno)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.btnsontarihsec)
         Me.Controls.Add(Me.grbislem)
@@ -448,7 +448,7 @@ Partial Class Frmlstaidat
     Friend WithEvents Label4 As Label
     Friend WithEvents Label3 As Label
     Friend WithEvents ddl_int_ay_id As ComboBox
-    Friend WithEvents txt_nva_makbuzno As TextBox
+    Friend WithEvents txt_nva_daireno As TextBox
     Friend WithEvents Label1 As Label
     Friend WithEvents btnsontarihsec As Button
     Friend WithEvents grbislem As GroupBox

@@ -16,13 +16,13 @@ Public Class Frmlstaidat
             sql = "select aidat_id,makbuztarihi,makbuzno,yil,yil_id,ay,ay_id,daire_id,blokno,kat,daireno,ad,soyad,tutar,aciklama from view_aidat order by makbuztarihi desc" 'sql sorgusunu dt  tablosuna ekliyor.dt tbalosunu da datagride yükler
             dt = vtb.oku_tabloya(sql) 'dt tablosuna aktarılsın.
             dgv_tbl_kasaislem.DataSource = dt
-            For Each row As DataGridViewColumn In dgv_tbl_kasaislem.Columns
-                If row.Name.Contains("tutar") Then
-                    row.DefaultCellStyle.Format = "N2"
+            For Each col As DataGridViewColumn In dgv_tbl_kasaislem.Columns
+                If col.Name.Contains("tutar") Then
+                    col.DefaultCellStyle.Format = "N2"
                     ' Format and alignment are set only in this method. The other queries rebind
                     ' the grid but keep the column styles.
-                    row.DefaultCellStyle.FormatProvider = System.Globalization.CultureInfo.GetCultureInfo("tr-TR")
-                    row.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                    col.DefaultCellStyle.FormatProvider = System.Globalization.CultureInfo.GetCultureInfo("tr-TR")
+                    col.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
                 End If
             Next
 
@@ -186,14 +186,14 @@ Public Class Frmlstaidat
         End Try
     End Sub
 
-    Private Sub txt_nva_makbuzno_TextChanged(sender As Object, e As EventArgs) Handles txt_nva_makbuzno.TextChanged
+    Private Sub txt_nva_daireno_TextChanged(sender As Object, e As EventArgs) Handles txt_nva_daireno.TextChanged
         Try
             sql = ""
 
             ' This matches daireno exactly. Other filters are not kept, so each box alone replaces
             ' the grid.
-            If (txt_nva_makbuzno.Text <> "") Then
-                sql = " and daireno='" + txt_nva_makbuzno.Text.Replace("'", "''") + "'"
+            If (txt_nva_daireno.Text <> "") Then
+                sql = " and daireno='" + txt_nva_daireno.Text.Replace("'", "''") + "'"
             End If
 
             sql = "select aidat_id,makbuztarihi,makbuzno,yil,yil_id,ay_id,ay,daire_id,blokno,kat,daireno,ad,soyad,tutar,aciklama from view_aidat where 1=1 " + sql + " order by makbuztarihi desc"
@@ -293,7 +293,7 @@ Public Class Frmlstaidat
         If (ddl_int_yil_id.Text <> "") Then str_sorgu = str_sorgu & " and yil='" + ddl_int_yil_id.Text.Replace("'", "''") + "'"
         If (ddl_int_ay_id.Text <> "") Then str_sorgu = str_sorgu & " and ay='" + ddl_int_ay_id.Text.Replace("'", "''") + "'"
         ' Here daireno is a prefix match, while typing in the box alone gives an exact match.
-        If txt_nva_makbuzno.Text <> "" Then str_sorgu = str_sorgu & " and daireno like '" + txt_nva_makbuzno.Text.Replace("'", "''") + Me.Str + "'"
+        If txt_nva_daireno.Text <> "" Then str_sorgu = str_sorgu & " and daireno like '" + txt_nva_daireno.Text.Replace("'", "''") + Me.Str + "'"
         ' This repeats the date rules of the TextChanged handlers so that the search combines them
         ' with every other filter.
         If (msk_dat_makbuztarihi.Text <> "  .  ." And msk_dat_makbuztarihi1.Text = "  .  .") Then
@@ -321,7 +321,7 @@ Public Class Frmlstaidat
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         txt_nva_adsoyad.Text = ""
-        txt_nva_makbuzno.Text = ""
+        txt_nva_daireno.Text = ""
         ddl_int_ay_id.Text = ""
         ddl_int_yil_id.Text = ""
         msk_dat_makbuztarihi.Text = "  .  ."

@@ -149,14 +149,14 @@ Public Class frmfirma
 
     Private Sub CompaniesGrid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles CompaniesGrid.CellClick
         Dim sql As String
-        Dim uye_id As Integer
+        Dim gelen_id As Integer
         Try
             ' The empty new row at the bottom of the grid has no firma_id, so clicking it loads
             ' nothing and leaves the fields as they are.
             If (CompaniesGrid.CurrentRow.Cells("firma_id").Value Is Nothing Or IsDBNull(CompaniesGrid.CurrentRow.Cells("firma_id").Value)) Then
             Else
-                uye_id = CompaniesGrid.CurrentRow.Cells("firma_id").Value
-                sql = "set dateformat dmy select * from tbl_firma where firma_id=" & uye_id
+                gelen_id = CompaniesGrid.CurrentRow.Cells("firma_id").Value
+                sql = "set dateformat dmy select * from tbl_firma where firma_id=" & gelen_id
                 ' dt now holds only this company's row; the grid stays bound to the table it was
                 ' given earlier.
                 dt = vtb.oku_tabloya(sql)

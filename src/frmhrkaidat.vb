@@ -133,11 +133,11 @@ Public Class frmhrkaidat
 
     Private Sub txt_int_aidat_id_TextChanged(sender As Object, e As EventArgs) Handles txt_int_aidat_id.TextChanged
         Try
-            Dim sorqu As String
+            Dim sorgu As String
             ' CInt throws when the box is blank. The empty Catch then leaves the grid unchanged.
-            sorqu = "set dateformat dmy select aidat_id,makbuzno,makbuztarihi,yil_id,ay_id,daire_id,daireno,tutar,aciklama  from view_aidat where aidat_id=" & CInt(txt_int_aidat_id.Text)
+            sorgu = "set dateformat dmy select aidat_id,makbuzno,makbuztarihi,yil_id,ay_id,daire_id,daireno,tutar,aciklama  from view_aidat where aidat_id=" & CInt(txt_int_aidat_id.Text)
 
-            dgv_tbl_kasaislem.DataSource = vtb.oku_tabloya(sorqu)
+            dgv_tbl_kasaislem.DataSource = vtb.oku_tabloya(sorgu)
             'tutar kolonu sayı formatı
             For Each col As DataGridViewColumn In dgv_tbl_kasaislem.Columns
                 If col.Name.Contains("tutar") Then

@@ -37,7 +37,7 @@ Public Class frmhrkgider
                 End Try
 
             Else
-                tahsilatguncelle()
+                odemeguncelle()
             End If
 
 
@@ -46,7 +46,7 @@ Public Class frmhrkgider
             lbluyari.Text = ex.Message
         End Try
     End Sub
-    Public Sub tahsilatguncelle()
+    Public Sub odemeguncelle()
         Try
             lbluyari.Text = ""
             Dim KOMUT As New SqlCommand
@@ -146,15 +146,15 @@ Public Class frmhrkgider
 
     Private Sub dgv_tbl_kasaislem_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgv_tbl_kasaislem.CellClick
         Try
-            Dim Sqlcari As String
-            Dim carid As Integer
+            Dim Sqlgelirgider As String
+            Dim gelirgiderid As Integer
             ' Rows without an id, such as the grid's new-row line, are ignored.
             If dgv_tbl_kasaislem.CurrentRow.Cells("gelirgider_id").Value Is Nothing = True Or IsDBNull(dgv_tbl_kasaislem.CurrentRow.Cells("gelirgider_id").Value) Then
                 Exit Sub
             End If
-            carid = dgv_tbl_kasaislem.CurrentRow.Cells("gelirgider_id").Value
-            Sqlcari = "set dateformat dmy select gelirgider_id,makbuzno,makbuztarihi,islemturu,islemturu_id,hareket_id,firma_id,tutar,aciklama from view_gelirgider where gelirgider_id=" & carid
-            dt = vtb.oku_tabloya(Sqlcari)
+            gelirgiderid = dgv_tbl_kasaislem.CurrentRow.Cells("gelirgider_id").Value
+            Sqlgelirgider = "set dateformat dmy select gelirgider_id,makbuzno,makbuztarihi,islemturu,islemturu_id,hareket_id,firma_id,tutar,aciklama from view_gelirgider where gelirgider_id=" & gelirgiderid
+            dt = vtb.oku_tabloya(Sqlgelirgider)
             dr = dt.Rows(0)
 
             For Each dr As DataRow In dt.Rows

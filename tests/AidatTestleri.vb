@@ -147,7 +147,7 @@ Public Class AidatTestleri
                      Assert.Equal({"503", "502", "501"}, bulunan())
                      l.ddl_int_ay_id.Text = "Nisan"
                      Assert.Equal({"503", "502"}, bulunan())
-                     l.txt_nva_makbuzno.Text = "62"
+                     l.txt_nva_daireno.Text = "62"
                      Assert.Equal({"504", "503"}, bulunan())
                      l.btnara.PerformClick()
                      Assert.Equal({"503"}, bulunan())
