@@ -269,7 +269,7 @@ Public Class frmdaire
                 Next
             End If
         Catch hata As Exception
-            lbluyari.Text = hata.Message.ToString
+            lbluyari.Text = hata.Message
         End Try
     End Sub
 

@@ -173,7 +173,7 @@ Public Class frmfirma
                 Next
             End If
         Catch ex As Exception
-            lbluyari.Text = ex.Message.ToString
+            lbluyari.Text = ex.Message
         End Try
     End Sub
 

@@ -165,7 +165,6 @@ Public Class frmgiris
                 For Each dr In dt.Rows
                     If txt_nva_kod.Text = dr("kullanicikod") And txt_nva_sifre.Text = dr("kullanicisifre") Then
                         Me.Hide()
-                        Dim akrn As New frmapartman()
                         frmapartman.Show()
                         frmapartman.Show()
                         If dr("kullaniciyetki_id") = 1 Then

@@ -216,7 +216,7 @@ Public Class frmhrkaidat
             txt_nva_makbuzno.Text = mkbz
 
         Catch ex As Exception
-            lbluyari.Text = ex.Message.ToString
+            lbluyari.Text = ex.Message
         End Try
     End Sub
 

@@ -228,7 +228,7 @@ Public Class frmhrkgelir
 
         Catch ex As Exception
 
-            lbluyari.Text = ex.Message.ToString
+            lbluyari.Text = ex.Message
 
 
             If ex.Message = "Nesne başvurusu bir nesnenin örneğine ayarlanmadı." Then

@@ -211,7 +211,7 @@ Public Class frmhrkgider
             txt_nva_makbuzno.Text = makbuzno
 
         Catch ex As Exception
-            lbluyari.Text = ex.Message.ToString
+            lbluyari.Text = ex.Message
 
         End Try
     End Sub

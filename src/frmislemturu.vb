@@ -174,7 +174,7 @@ Public Class frmislemturu
                 Next
             End If
         Catch ex As Exception
-            lbluyari.Text = ex.Message.ToString
+            lbluyari.Text = ex.Message
         End Try
     End Sub
 

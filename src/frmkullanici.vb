@@ -221,7 +221,7 @@ Public Class frmkullanici
                 Next
             End If
         Catch ex As Exception
-            Me.lbluyari.Text = ex.Message.ToString
+            Me.lbluyari.Text = ex.Message
         End Try
     End Sub
 

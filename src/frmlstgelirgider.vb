@@ -214,8 +214,8 @@ Public Class Frmlstgelirgider
                 ' Double-click routes on hareket_id instead, where only 1 and 2 open a form. A
                 ' non-numeric value fails the implicit Int32 conversion and the message is shown
                 ' in lbluyari.
-                Dim id As Int32 = dgv_tbl_kasaislem.CurrentRow.Cells("gelirgider_id").Value.ToString
-                Dim hareketid As Int32 = dgv_tbl_kasaislem.CurrentRow.Cells("hareket_id").Value.ToString
+                Dim id As Int32 = dgv_tbl_kasaislem.CurrentRow.Cells("gelirgider_id").Value
+                Dim hareketid As Int32 = dgv_tbl_kasaislem.CurrentRow.Cells("hareket_id").Value
                 If hareketid = 1 Then
                     frmhrkgelir.txt_int_gelirgider_id.Text = id
                     Me.Close()

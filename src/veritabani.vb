@@ -90,9 +90,9 @@ Public Class veritabani
     End Function
 
     Public Sub altagecir(cnt As Control, e As KeyPressEventArgs)
-        Dim val As Integer = Convert.ToInt32(e.KeyChar)
-        ' Key code 13 is Enter; marking it handled stops the character, and focus moves to cnt.
-        If val = 13 Then
+        ' Enter types a carriage return; marking it handled stops the character, and focus moves
+        ' to cnt.
+        If e.KeyChar = ControlChars.Cr Then
             e.Handled = True
             cnt.Focus()
         End If
